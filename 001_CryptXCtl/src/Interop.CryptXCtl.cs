@@ -70,6 +70,31 @@ namespace CryptXCtl
             typeof(object).GetMethod("Finalize", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
+
+        ~__CryptX_EventProvider()
+        {
+            if (this.m_ConnectionPoint != null)
+            {
+                foreach (__CryptX_SinkHelper helper in this.m_aEventSinkHelpers)
+                {
+                    this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                }
+                Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                this.m_ConnectionPoint = null;
+            }
+        }
+    }
+    [ComImport, CoClass(typeof(CryptXClass)), Guid("55F8A9A0-5F7A-4DB2-B566-88CB10FBE09E")]
+    public interface CryptX : _CryptX, __CryptX_Event
+    {
+    }
+    [Guid("74D4B007-48BA-4260-87D1-A5E0CFC6BDE7"), TypeLibType(TypeLibTypeFlags.FHidden)]
+    public interface __CryptX
+    {
+    }
+    [ComEventInterface(typeof(__CryptX), typeof(__CryptX_EventProvider)), TypeLibType(TypeLibTypeFlags.FHidden)]
+    public interface __CryptX_Event
+    {
     }
     [Guid("DD06950E-C9A2-42E9-AF1B-38B8F60D6422")]
     public enum DigitalSignature

@@ -13,7 +13,7 @@ namespace XtremeSuiteControls
     [ClassInterface(ClassInterfaceType.None)]
     [Guid("73141231-74B2-4B4E-832F-787326DB3151")]
     [TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl)]
-    public class ComboBoxClass : _DComboBox, ComboBox, _DComboBoxEvents_Event
+    public partial class ComboBoxClass : _DComboBox, ComboBox, _DComboBoxEvents_Event
     {
         /// <summary>
         /// Index is an optional VARIANT, so omitting it leaves the insert position up to the

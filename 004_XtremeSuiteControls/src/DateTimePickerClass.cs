@@ -14,7 +14,7 @@ namespace XtremeSuiteControls
     [DefaultMember("Value")]
     [Guid("BF03D466-8E14-4DE4-9A18-6D0DB968CA35")]
     [TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl)]
-    public class DateTimePickerClass : _DDateTimePicker, DateTimePicker, _DDateTimePickerEvents_Event
+    public partial class DateTimePickerClass : _DDateTimePicker, DateTimePicker, _DDateTimePickerEvents_Event
     {
         [DispId(-552)]
         [MethodImpl(MethodImplOptions.InternalCall | MethodImplOptions.PreserveSig)]

@@ -620,8 +620,29 @@ namespace XtremeSuiteControls {
         public void Dispose() {
             // GC.SuppressFinalize follows this call, so the finalizer does not run again for this
             // instance after Dispose.
-            Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(this, null);
             System.GC.SuppressFinalize(this);
+        }
+
+        /// <summary>
+        /// The cleanup that Dispose runs: unadvises every sink still listed and releases the
+        /// connection point. A finalizer must not throw, so a failure here is dropped.
+        /// </summary>
+        ~_DLabelEvents_EventProvider() {
+            System.Threading.Monitor.Enter(this);
+            try {
+                if ((m_ConnectionPoint != null)) {
+                    foreach (XtremeSuiteControls._DLabelEvents_SinkHelper SinkHelper in m_aEventSinkHelpers) {
+                        m_ConnectionPoint.Unadvise(SinkHelper.m_dwCookie);
+                    }
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                }
+            }
+            catch (System.Exception) {
+            }
+            finally {
+                System.Threading.Monitor.Exit(this);
+            }
         }
     }
 
@@ -1422,8 +1443,29 @@ namespace XtremeSuiteControls {
         public void Dispose() {
             // SuppressFinalize follows, so the finalizer is not run a second time for this
             // instance.
-            Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(this, null);
             System.GC.SuppressFinalize(this);
+        }
+
+        /// <summary>
+        /// The cleanup that Dispose runs: unadvises every sink still listed and releases the
+        /// connection point. A finalizer must not throw, so a failure here is dropped.
+        /// </summary>
+        ~_DTrayIconEvents_EventProvider() {
+            System.Threading.Monitor.Enter(this);
+            try {
+                if ((m_ConnectionPoint != null)) {
+                    foreach (XtremeSuiteControls._DTrayIconEvents_SinkHelper SinkHelper in m_aEventSinkHelpers) {
+                        m_ConnectionPoint.Unadvise(SinkHelper.m_dwCookie);
+                    }
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                }
+            }
+            catch (System.Exception) {
+            }
+            finally {
+                System.Threading.Monitor.Exit(this);
+            }
         }
     }
 
@@ -1698,8 +1740,29 @@ namespace XtremeSuiteControls {
         public void Dispose() {
             // SuppressFinalize follows, so the finalizer does not run again for this instance
             // after Dispose.
-            Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).Invoke(this, null);
             System.GC.SuppressFinalize(this);
+        }
+
+        /// <summary>
+        /// The cleanup that Dispose runs: unadvises every sink still listed and releases the
+        /// connection point. A finalizer must not throw, so a failure here is dropped.
+        /// </summary>
+        ~_DProgressBarEvents_EventProvider() {
+            System.Threading.Monitor.Enter(this);
+            try {
+                if ((m_ConnectionPoint != null)) {
+                    foreach (XtremeSuiteControls._DProgressBarEvents_SinkHelper SinkHelper in m_aEventSinkHelpers) {
+                        m_ConnectionPoint.Unadvise(SinkHelper.m_dwCookie);
+                    }
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                }
+            }
+            catch (System.Exception) {
+            }
+            finally {
+                System.Threading.Monitor.Exit(this);
+            }
         }
     }
 

@@ -388,7 +388,7 @@ namespace XtremeSuiteControls
 	}
 
 	[ComImport, ClassInterface(ClassInterfaceType.None), ComSourceInterfaces("XtremeSuiteControls._DTaskDialogEvents\0\0"), Guid("245DE256-A55C-494F-AC1E-FC0CBBFB0F72"), TypeLibType(TypeLibTypeFlags.FControl | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FCanCreate)]
-	public class TaskDialogClass : _DTaskDialog, TaskDialog, _DTaskDialogEvents_Event
+	public partial class TaskDialogClass : _DTaskDialog, TaskDialog, _DTaskDialogEvents_Event
 	{
 		/// <summary>
 		/// Blocks until the dialog closes and returns an int result; buttons added with AddButton

@@ -32,7 +32,7 @@ namespace XtremeSuiteControls
     /// double null; dropping the terminator breaks how the runtime splits the names.
     /// </summary>
     [ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl), ComSourceInterfaces("XtremeSuiteControls._DTrayIconEvents\0\0"), ClassInterface(ClassInterfaceType.None), Guid("2F9854B7-BB00-4A1C-B375-EE18FFC9BE20")]
-    public class TrayIconClass : _DTrayIcon, TrayIcon, _DTrayIconEvents_Event
+    public partial class TrayIconClass : _DTrayIcon, TrayIcon, _DTrayIconEvents_Event
     {
         /// <summary>
         /// Timeout and TipIcon are plain ints with no enum here; the strings cross as BSTRs.

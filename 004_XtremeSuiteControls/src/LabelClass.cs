@@ -9,7 +9,7 @@ namespace XtremeSuiteControls
     /// interface named in the null-terminated list.
     /// </summary>
     [ComImport, ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl), ComSourceInterfaces("XtremeSuiteControls._DLabelEvents\0\0"), Guid("9C76C475-BE01-46F9-AA40-9812618CA571")]
-    public class LabelClass : _DLabel, Label, _DLabelEvents_Event
+    public partial class LabelClass : _DLabel, Label, _DLabelEvents_Event
     {
         /// <summary>
         /// DispId -552 is the standard OLE AboutBox dispatch id.

@@ -206,7 +206,7 @@ namespace XtremeCommandBars
     [ClassInterfaceAttribute(ClassInterfaceType.None)]
     [ComSourceInterfacesAttribute("XtremeCommandBars.IStatusBarEvents\0\0")]
     [ComImportAttribute()]
-    public class StatusBarClass : IStatusBar, StatusBar, IStatusBarEvents_Event, System.Collections.IEnumerable
+    public partial class StatusBarClass : IStatusBar, StatusBar, IStatusBarEvents_Event, System.Collections.IEnumerable
     {
         
         /// <summary>
