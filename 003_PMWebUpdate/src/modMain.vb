@@ -7,7 +7,8 @@
 Module modMain
 
     Private strCurrentFile As String = ""
-    ' The default instance is per thread: the update thread works on the form that Main got.
+    ' The default instance is per thread: the update thread works on the form that Main got,
+    ' and changes its controls through Invoke, on the form's thread.
     Private frmUpdate As frmWebUpd
 
     Public Sub Main()
@@ -42,7 +43,7 @@ Module modMain
         End Try
 
         Try
-            objOptions.Password = frmUpdate.AxCryptX1.Decrypt(strPassword)
+            objOptions.Password = frmUpdate.Invoke(New Func(Of String)(Function() frmUpdate.AxCryptX1.Decrypt(strPassword)))
         Catch ex As Exception
             subStatus("Das Kennwort in den Einstellungen kann nicht entschlüsselt werden.")
             Exit Sub
@@ -62,14 +63,16 @@ Module modMain
             Try
                 subStatus("Lade die Dateien aus " & strRemote & " nach " & strLocal & " ...")
                 Directory.CreateDirectory(strLocal)
-                frmUpdate.ProgressBar1.Value = 0
-                frmUpdate.ProgressBar1.Visible = True
+                frmUpdate.Invoke(New MethodInvoker(Sub()
+                                                       frmUpdate.ProgressBar1.Value = 0
+                                                       frmUpdate.ProgressBar1.Visible = True
+                                                   End Sub))
                 intFiles = objSession.GetFiles(strRemote, strLocal).Transfers.Count
                 subStatus("Update beendet: " & intFiles & " Dateien übertragen.")
             Catch ex As Exception
                 subStatus(fktCancelled("Fehler bei der Übertragung: " & ex.Message))
             Finally
-                frmUpdate.ProgressBar1.Visible = False
+                frmUpdate.Invoke(New MethodInvoker(Sub() frmUpdate.ProgressBar1.Visible = False))
             End Try
         End Using
     End Sub
@@ -93,7 +96,7 @@ Module modMain
     End Function
 
     Private Sub subStatus(ByVal strText As String)
-        frmUpdate.ctlStatus.Text &= strText & vbCrLf
+        frmUpdate.Invoke(New MethodInvoker(Sub() frmUpdate.ctlStatus.Text &= strText & vbCrLf))
     End Sub
 
     Private Sub subFileTransferProgress(ByVal sender As Object, ByVal e As WinSCP.FileTransferProgressEventArgs)
@@ -101,8 +104,10 @@ Module modMain
             strCurrentFile = e.FileName
             subStatus("Lade " & e.FileName)
         End If
-        frmUpdate.ProgressBar1.Value = CInt(e.FileProgress * 100)
-        frmUpdate.ctlBpS.Text = e.CPS.ToString
+        frmUpdate.Invoke(New MethodInvoker(Sub()
+                                               frmUpdate.ProgressBar1.Value = CInt(e.FileProgress * 100)
+                                               frmUpdate.ctlBpS.Text = e.CPS.ToString
+                                           End Sub))
     End Sub
 
 End Module

@@ -51,10 +51,13 @@ Public Class UpdateTests
         fktStart = frm
     End Function
 
-    ''' <summary>Pumps the form's messages until the status holds the text, then closes it.</summary>
+    ''' <summary>
+    ''' Pumps the form's messages until the status holds the text and the progress bar is hidden
+    ''' (the update's last use of the form), then closes it.
+    ''' </summary>
     Private Shared Function fktStatusAfter(ByVal frm As PMWebUpdate.frmWebUpd, ByVal strText As String) As String
         Dim watch As Stopwatch = Stopwatch.StartNew()
-        Do Until frm.ctlStatus.Text.Contains(strText) OrElse watch.Elapsed.TotalSeconds > 60
+        Do Until (frm.ctlStatus.Text.Contains(strText) AndAlso Not frm.ProgressBar1.Visible) OrElse watch.Elapsed.TotalSeconds > 60
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
@@ -66,10 +69,14 @@ Public Class UpdateTests
     Public Sub DownloadsTheFilesOfTheRemoteFolder()
         File.WriteAllText(Path.Combine(strRemote, "eins.txt"), "erste Datei")
         File.WriteAllBytes(Path.Combine(strRemote, "zwei.bin"), New Byte(99999) {})
+        ' Enough files that the status box has to scroll.
+        For intFile As Integer = 1 To 30
+            File.WriteAllText(Path.Combine(strRemote, "datei" & intFile & ".txt"), "Datei " & intFile)
+        Next
 
         Dim strStatus As String = fktStatusAfter(fktStart("geheim"), "Update beendet")
 
-        Assert.Contains("Update beendet: 2 Dateien übertragen.", strStatus)
+        Assert.Contains("Update beendet: 32 Dateien übertragen.", strStatus)
         Assert.Equal("erste Datei", File.ReadAllText(Path.Combine(strLocal, "eins.txt")))
         Assert.Equal(100000, New FileInfo(Path.Combine(strLocal, "zwei.bin")).Length)
     End Sub
