@@ -54,9 +54,10 @@ Public Class WebServices
             ' GetRequestStream.
             objWebRequest.ContentLength = utf8PostData.Length
 
-            Dim postDataStream As Stream = objWebRequest.GetRequestStream()
-            postDataStream.Write(utf8PostData, 0, utf8PostData.Length)
-            postDataStream.Close()
+            Using postDataStream As Stream = objWebRequest.GetRequestStream()
+                postDataStream.Write(utf8PostData, 0, utf8PostData.Length)
+                postDataStream.Close()
+            End Using
 
             Try
 
@@ -77,13 +78,13 @@ Public Class WebServices
                         End If
 
                     Case HttpStatusCode.Found, HttpStatusCode.MovedPermanently
-                        strResult = "ERROR: Unable to read response content. URL has moved. StatusCode={0}."
+                        strResult = String.Format("ERROR: Unable to read response content. URL has moved. StatusCode={0}.", CInt(objWebResponse.StatusCode))
 
                     Case HttpStatusCode.NotFound
-                        strResult = "ERROR: Unable to read response content. URL not found. StatusCode={0}."
+                        strResult = String.Format("ERROR: Unable to read response content. URL not found. StatusCode={0}.", CInt(objWebResponse.StatusCode))
 
                     Case Else
-                        strResult = "ERROR: Unable to read response content. StatusCode={0}."
+                        strResult = String.Format("ERROR: Unable to read response content. StatusCode={0}.", CInt(objWebResponse.StatusCode))
 
                 End Select
 
@@ -139,9 +140,10 @@ Public Class WebServices
             objWebRequest.ContentType = "application/x-www-form-urlencoded"
             objWebRequest.ContentLength = utf8PostData.Length
 
-            Dim postDataStream As Stream = objWebRequest.GetRequestStream()
-            postDataStream.Write(utf8PostData, 0, utf8PostData.Length)
-            postDataStream.Close()
+            Using postDataStream As Stream = objWebRequest.GetRequestStream()
+                postDataStream.Write(utf8PostData, 0, utf8PostData.Length)
+                postDataStream.Close()
+            End Using
 
             Try
 
@@ -160,13 +162,13 @@ Public Class WebServices
                         End If
 
                     Case HttpStatusCode.Found, HttpStatusCode.MovedPermanently
-                        strResult = "ERROR: Unable to read response content. URL has moved. StatusCode={0}."
+                        strResult = String.Format("ERROR: Unable to read response content. URL has moved. StatusCode={0}.", CInt(objWebResponse.StatusCode))
 
                     Case HttpStatusCode.NotFound
-                        strResult = "ERROR: Unable to read response content. URL not found. StatusCode={0}."
+                        strResult = String.Format("ERROR: Unable to read response content. URL not found. StatusCode={0}.", CInt(objWebResponse.StatusCode))
 
                     Case Else
-                        strResult = "ERROR: Unable to read response content. StatusCode={0}."
+                        strResult = String.Format("ERROR: Unable to read response content. StatusCode={0}.", CInt(objWebResponse.StatusCode))
 
                 End Select
 
