@@ -15,7 +15,8 @@ Module modMain
         frmUpdate = frmWebUpd
         Dim thrUpdate As New Threading.Thread(AddressOf subUpdate)
         thrUpdate.IsBackground = True
-        thrUpdate.Start()
+        ' Load runs before the window is shown; starting once it is lets Invoke find the window.
+        AddHandler frmUpdate.Shown, Sub() thrUpdate.Start()
     End Sub
 
     Private Sub subUpdate()
