@@ -36,11 +36,11 @@ Public Class UpdateTests
     End Sub
 
     ''' <summary>Writes the program's config file, then shows the form and returns it.</summary>
-    Private Function fktStart(ByVal strPassword As String, Optional ByVal strHost As String = "127.0.0.1") As PMWebUpdate.frmWebUpd
+    Private Function fktStart(ByVal strPassword As String) As PMWebUpdate.frmWebUpd
         Dim frm As PMWebUpdate.frmWebUpd = PMWebUpdate.My.MyProject.Forms.frmWebUpd
         File.WriteAllText(GetType(PMWebUpdate.frmWebUpd).Assembly.Location & ".config",
             "<configuration><appSettings>" &
-            "<add key=""FtpHost"" value=""" & strHost & """ />" &
+            "<add key=""FtpHost"" value=""127.0.0.1"" />" &
             "<add key=""FtpPort"" value=""" & intPort & """ />" &
             "<add key=""FtpUser"" value=""pmupdate"" />" &
             "<add key=""FtpPassword"" value=""" & frm.AxCryptX1.Encrypt(strPassword) & """ />" &
