@@ -45,13 +45,11 @@ namespace CryptXCtl
 
         private void Init()
         {
-            IConnectionPoint ppCP = null;
             // The IID bytes must stay in this order: the Guid(byte[]) constructor reads the first
             // three fields little-endian, so reordering yields a different interface id and
             // FindConnectionPoint fails.
             Guid riid = new Guid(new byte[] { 7, 0xb0, 0xd4, 0x74, 0xba, 0x48, 0x60, 0x42, 0x87, 0xd1, 0xa5, 0xe0, 0xcf, 0xc6, 0xbd, 0xe7 });
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref riid, out ppCP);
-            this.m_ConnectionPoint = (IConnectionPoint) ppCP;
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref riid, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new ArrayList();
         }
 
