@@ -32,15 +32,14 @@ Public Class WebServices
         Dim objWebRequest As HttpWebRequest
         Dim objWebResponse As HttpWebResponse = Nothing
         Dim boolAllowAutoRedirect As Boolean = True
-        ' -1 is Timeout.Infinite, so the request waits without limit.
-        Dim intTimeOut As Integer = -1
+        Dim intTimeOut As Integer = System.Threading.Timeout.Infinite
         Dim strPostData As String = ""
 
         ' The query is appended as given, so callers must form-encode it themselves.
         strPostData = "qry=" & strQueryString
 
         ' Encoding.ASCII turns any non-ASCII character into '?'.
-        Dim utf8PostData As Byte() = Encoding.ASCII.GetBytes(strPostData)
+        Dim bytPostData As Byte() = Encoding.ASCII.GetBytes(strPostData)
 
         Try
 
@@ -52,10 +51,10 @@ Public Class WebServices
             objWebRequest.ContentType = "application/x-www-form-urlencoded"
             ' ContentLength must equal the number of bytes written below and be set before
             ' GetRequestStream.
-            objWebRequest.ContentLength = utf8PostData.Length
+            objWebRequest.ContentLength = bytPostData.Length
 
             Using postDataStream As Stream = objWebRequest.GetRequestStream()
-                postDataStream.Write(utf8PostData, 0, utf8PostData.Length)
+                postDataStream.Write(bytPostData, 0, bytPostData.Length)
                 postDataStream.Close()
             End Using
 
@@ -122,12 +121,12 @@ Public Class WebServices
         Dim objWebRequest As HttpWebRequest
         Dim objWebResponse As HttpWebResponse = Nothing
         Dim boolAllowAutoRedirect As Boolean = True
-        Dim intTimeOut As Integer = -1
+        Dim intTimeOut As Integer = System.Threading.Timeout.Infinite
         Dim strPostData As String = ""
 
         strPostData = strPostString
 
-        Dim utf8PostData As Byte() = Encoding.ASCII.GetBytes(strPostData)
+        Dim bytPostData As Byte() = Encoding.ASCII.GetBytes(strPostData)
 
         Try
 
@@ -138,10 +137,10 @@ Public Class WebServices
             objWebRequest.AllowAutoRedirect = boolAllowAutoRedirect
             objWebRequest.Timeout = intTimeOut
             objWebRequest.ContentType = "application/x-www-form-urlencoded"
-            objWebRequest.ContentLength = utf8PostData.Length
+            objWebRequest.ContentLength = bytPostData.Length
 
             Using postDataStream As Stream = objWebRequest.GetRequestStream()
-                postDataStream.Write(utf8PostData, 0, utf8PostData.Length)
+                postDataStream.Write(bytPostData, 0, bytPostData.Length)
                 postDataStream.Close()
             End Using
 
