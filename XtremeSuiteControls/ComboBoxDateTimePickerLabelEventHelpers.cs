@@ -28,7 +28,7 @@ namespace XtremeSuiteControls
             // If the container does not support this event interface, the call fails and no
             // connection point or list is set up.
             m_ConnectionPointContainer.FindConnectionPoint(ref g, out tempConnectionPoint);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)(tempConnectionPoint);
+            m_ConnectionPoint = tempConnectionPoint;
             // The list is created together with the connection point, so both are non-null at the
             // same times.
             m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -598,7 +598,7 @@ namespace XtremeSuiteControls
             System.Guid g = new System.Guid(new byte[]{
 			218,230,179,206,126,122,182,67,132,104,11,116,173,186,17,104 });
             m_ConnectionPointContainer.FindConnectionPoint(ref g, out tempConnectionPoint);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)(tempConnectionPoint);
+            m_ConnectionPoint = tempConnectionPoint;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 

@@ -42,7 +42,7 @@ namespace XtremeSuiteControls {
             m_ConnectionPointContainer.FindConnectionPoint(ref IID_InterfaceOfInterest, out pLocalConnectionPoint);
 
             // save connection point locally
-            m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(pLocalConnectionPoint));
+            m_ConnectionPoint = pLocalConnectionPoint;
 
             // create sink array
             m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -686,7 +686,7 @@ namespace XtremeSuiteControls {
             m_ConnectionPointContainer.FindConnectionPoint(ref IID_InterfaceOfInterest, out pLocalConnectionPoint);
 
             // save connection point locally
-            m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(pLocalConnectionPoint));
+            m_ConnectionPoint = pLocalConnectionPoint;
 
             // create sink array
             m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -1712,7 +1712,7 @@ namespace XtremeSuiteControls {
             m_ConnectionPointContainer.FindConnectionPoint(ref IID_InterfaceOfInterest, out pLocalConnectionPoint);
 
             // save connection point locally
-            m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(pLocalConnectionPoint));
+            m_ConnectionPoint = pLocalConnectionPoint;
 
             // create sink array
             m_aEventSinkHelpers = new System.Collections.ArrayList();

@@ -27,7 +27,7 @@ namespace XtremeSuiteControls
             // IID of the task-dialog event interface whose connection point the sinks attach to.
             System.Guid tmpIID = new Guid(0xb92c5c2d, 0xa70b, 0x4266, 0x91, 0xce, 0x44, 0x75, 0xe8, 0xa4, 0x55, 0xb9);
             m_ConnectionPointContainer.FindConnectionPoint(ref tmpIID, out tmpConnectionPoint);
-            m_ConnectionPoint = (IConnectionPoint)tmpConnectionPoint;
+            m_ConnectionPoint = tmpConnectionPoint;
             // The sink list is created together with the connection point, so the two are either
             // both set or both null after a full removal.
             m_aEventSinkHelpers = new ArrayList();
