@@ -1873,6 +1873,4 @@ namespace XtremeSuiteControls {
         [System.Runtime.InteropServices.DispIdAttribute(2)]
         public virtual extern XtremeSuiteControls.XTPCurrentSystemTheme GetCurrentSystemTheme();
     }
-
-    #pragma warning restore 1591
 }

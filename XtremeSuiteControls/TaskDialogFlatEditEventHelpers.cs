@@ -11,7 +11,7 @@ namespace XtremeSuiteControls
 {
     #region EventProvider classes
     
-    internal sealed partial class _DTaskDialogEvents_EventProvider : _DTaskDialogEvents_Event, IDisposable
+    internal sealed class _DTaskDialogEvents_EventProvider : _DTaskDialogEvents_Event, IDisposable
     {
         private IConnectionPointContainer m_ConnectionPointContainer;
         private ArrayList m_aEventSinkHelpers;
@@ -46,7 +46,7 @@ namespace XtremeSuiteControls
                 int cookie;
                 // The sink is advised before its delegate is set. An event raised in that gap
                 // reaches a sink whose delegates are all null and is dropped.
-                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie); ;
+                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie);
                 // The cookie is kept on the sink because Unadvise needs the exact value Advise
                 // returned.
                 tmpSinkHelper.m_dwCookie = cookie;
@@ -103,7 +103,7 @@ namespace XtremeSuiteControls
                 if (m_ConnectionPoint == null) { Init(); }
                 _DTaskDialogEvents_SinkHelper tmpSinkHelper = new _DTaskDialogEvents_SinkHelper();
                 int cookie;
-                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie); ;
+                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie);
                 tmpSinkHelper.m_dwCookie = cookie;
                 tmpSinkHelper.m_HyperlinkClickedDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSinkHelper);
@@ -149,7 +149,7 @@ namespace XtremeSuiteControls
                 if (m_ConnectionPoint == null) { Init(); }
                 _DTaskDialogEvents_SinkHelper tmpSinkHelper = new _DTaskDialogEvents_SinkHelper();
                 int cookie;
-                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie); ;
+                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie);
                 tmpSinkHelper.m_dwCookie = cookie;
                 tmpSinkHelper.m_RadioButtonClickedDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSinkHelper);
@@ -194,7 +194,7 @@ namespace XtremeSuiteControls
                 if (m_ConnectionPoint == null) { Init(); }
                 _DTaskDialogEvents_SinkHelper tmpSinkHelper = new _DTaskDialogEvents_SinkHelper();
                 int cookie;
-                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie); ;
+                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie);
                 tmpSinkHelper.m_dwCookie = cookie;
                 tmpSinkHelper.m_VerificationClickedDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSinkHelper);
@@ -239,7 +239,7 @@ namespace XtremeSuiteControls
                 if (m_ConnectionPoint == null) { Init(); }
                 _DTaskDialogEvents_SinkHelper tmpSinkHelper = new _DTaskDialogEvents_SinkHelper();
                 int cookie;
-                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie); ;
+                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie);
                 tmpSinkHelper.m_dwCookie = cookie;
                 tmpSinkHelper.m_ExpandButtonClickedDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSinkHelper);
@@ -285,7 +285,7 @@ namespace XtremeSuiteControls
                 if (m_ConnectionPoint == null) { Init(); }
                 _DTaskDialogEvents_SinkHelper tmpSinkHelper = new _DTaskDialogEvents_SinkHelper();
                 int cookie;
-                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie); ;
+                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie);
                 tmpSinkHelper.m_dwCookie = cookie;
                 tmpSinkHelper.m_TimerDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSinkHelper);
@@ -330,7 +330,7 @@ namespace XtremeSuiteControls
                 if (m_ConnectionPoint == null) { Init(); }
                 _DTaskDialogEvents_SinkHelper tmpSinkHelper = new _DTaskDialogEvents_SinkHelper();
                 int cookie;
-                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie); ;
+                m_ConnectionPoint.Advise(tmpSinkHelper, out cookie);
                 tmpSinkHelper.m_dwCookie = cookie;
                 tmpSinkHelper.m_ConstructedDelegate = handler;
                 m_aEventSinkHelpers.Add(tmpSinkHelper);
