@@ -8,12 +8,12 @@ namespace XtremeSuiteControls {
     using System.Security.Permissions;
 
     /// <summary>
-    /// TypeLibType 0x1010 combines the dispatchable flag (0x1000) with the hidden flag (0x10).
+    /// TypeLibType combines the dispatchable flag with the hidden flag.
     /// Calls are late-bound through IDispatch::Invoke by DispId, so every DispId must match the
     /// control's type library. Member order does not matter here, but a wrong DispId invokes a
     /// different member or fails at run time.
     /// </summary>
-    [ComImport, Guid("B1DF796D-D274-417F-9252-4A5836D0A0C9"), TypeLibType(0x1010), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    [ComImport, Guid("B1DF796D-D274-417F-9252-4A5836D0A0C9"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DCommonDialog {
         /// <summary>
         /// PreserveSig keeps the declared return type as the call's result instead of treating it
@@ -58,17 +58,17 @@ namespace XtremeSuiteControls {
     /// DefaultMember names the property used when the object is accessed late-bound without a
     /// member name, Value for this control.
     /// </summary>
-    [Guid("AD23520C-D0DC-4E43-8B92-55946D1A8DFE"), DefaultMember("Value"), ComImport, TypeLibType(0x1010), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    [Guid("AD23520C-D0DC-4E43-8B92-55946D1A8DFE"), DefaultMember("Value"), ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DDateTimePicker {
         [DispId(-552), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         void AboutBox();
     }
 
     /// <summary>
-    /// TypeLibType 0x1000 marks a dispatchable source interface. The control calls these members on
+    /// TypeLibType FDispatchable marks a dispatchable source interface. The control calls these members on
     /// the sink, so names, parameters and DispIds must match what the control fires.
     /// </summary>
-    [ComImport, TypeLibType(0x1000), Guid("CEB3E6DA-7A7E-43B6-8468-0B74ADBA1168"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("CEB3E6DA-7A7E-43B6-8468-0B74ADBA1168"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DDateTimePickerEvents {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(1)]
         void Change();
@@ -92,7 +92,7 @@ namespace XtremeSuiteControls {
     /// <summary>
     /// Text is the default member for late-bound access to this control.
     /// </summary>
-    [Guid("EA6BB978-31B8-4F06-99A6-17A150A6FBE2"), TypeLibType(0x1010), DefaultMember("Text"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    [Guid("EA6BB978-31B8-4F06-99A6-17A150A6FBE2"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), DefaultMember("Text"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DFlatEdit {
         /// <summary>
         /// Prompt is an optional VARIANT. When omitted, a missing argument is sent rather than
@@ -104,7 +104,7 @@ namespace XtremeSuiteControls {
         void AboutBox();
     }
 
-    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(0x1000), Guid("B99E3549-B654-4763-A103-A3830E7E3B2D")]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("B99E3549-B654-4763-A103-A3830E7E3B2D")]
     public interface _DFlatEditEvents {
         [DispId(1), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         void Change();
@@ -180,13 +180,13 @@ namespace XtremeSuiteControls {
     [ComVisible(false)]
     public delegate void _DFlatEditEvents_OLEDragOverEventHandler([MarshalAs(UnmanagedType.Interface)] DataObject Data, ref int Effect, short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y, short state);
 
-    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(0x1010), Guid("A1837751-7F27-46D2-91A1-0442FD6DA0DD")]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), Guid("A1837751-7F27-46D2-91A1-0442FD6DA0DD")]
     public interface _DGroupBox {
         [DispId(-552), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         void AboutBox();
     }
 
-    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(0x1000), Guid("AF87BE9B-8784-4B18-976D-F889C1F8B1E9")]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("AF87BE9B-8784-4B18-976D-F889C1F8B1E9")]
     public interface _DGroupBoxEvents {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-605)]
         void MouseDown(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
@@ -215,7 +215,7 @@ namespace XtremeSuiteControls {
     [ComVisible(false)]
     public delegate void _DGroupBoxEvents_MouseUpEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 
-    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(0x1010), Guid("5EB30058-7F70-434B-9679-BEAB0B8EC24A")]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), Guid("5EB30058-7F70-434B-9679-BEAB0B8EC24A")]
     public interface _DHexEdit {
         /// <summary>
         /// Data is marshalled as a VARIANT, so its contents depend on what managed type is passed.
@@ -233,13 +233,13 @@ namespace XtremeSuiteControls {
         void AboutBox();
     }
 
-    [ComImport, Guid("8EF14566-A03D-4B53-8C43-AA02C1AAFEA9"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(0x1010)]
+    [ComImport, Guid("8EF14566-A03D-4B53-8C43-AA02C1AAFEA9"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
     public interface _DLabel {
         [DispId(-552), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         void AboutBox();
     }
 
-    [ComImport, Guid("27F28E94-FC32-47BE-AC0C-B5F7E9D9FFCF"), TypeLibType(0x1000), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    [ComImport, Guid("27F28E94-FC32-47BE-AC0C-B5F7E9D9FFCF"), TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DLabelEvents {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-600)]
         void Click();
@@ -264,7 +264,7 @@ namespace XtremeSuiteControls {
     [ComVisible(false)]
     public delegate void _DLabelEvents_MouseUpEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 
-    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("F34DDD83-F4CD-42E1-A634-1BC1C1EDBBE6"), TypeLibType(0x1010)]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("F34DDD83-F4CD-42E1-A634-1BC1C1EDBBE6"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
     public interface _DListBox {
         /// <summary>
         /// Index is an optional VARIANT, so leaving it out sends a missing argument rather than a

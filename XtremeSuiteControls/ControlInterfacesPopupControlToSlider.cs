@@ -7,11 +7,11 @@ namespace XtremeSuiteControls
     using System.Runtime.InteropServices;
 
     /// <summary>
-    /// Dispatch-only interface (InterfaceType 2 is InterfaceIsIDispatch): every call goes through
+    /// Dispatch-only interface (InterfaceIsIDispatch): every call goes through
     /// IDispatch::Invoke by the DispId, so the DispId values must match the control's type library
     /// exactly; the order and names of the members here do not matter.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1010), Guid("262438B0-034B-4EFA-A7D8-94E409B7F8F1"), DefaultMember("Item"), InterfaceType((short) 2)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), Guid("262438B0-034B-4EFA-A7D8-94E409B7F8F1"), DefaultMember("Item"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DPopupControl
     {
         /// <summary>
@@ -68,7 +68,7 @@ namespace XtremeSuiteControls
     /// Source (event) interface. The host implements it as a sink, and the control calls it by
     /// DispId, so these ids must stay in line with the delegates below.
     /// </summary>
-    [ComImport, InterfaceType((short) 2), Guid("39101C08-7787-44CF-AD0F-59D3D2737E5E"), TypeLibType((short) 0x1000)]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("39101C08-7787-44CF-AD0F-59D3D2737E5E"), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface _DPopupControlEvents
     {
         [DispId(1)]
@@ -88,14 +88,14 @@ namespace XtremeSuiteControls
     [ComVisible(false)]
     public delegate void _DPopupControlEvents_StateChangedEventHandler();
 
-    [ComImport, InterfaceType((short) 2), Guid("BB12B084-73D8-4ADF-8EFA-CB2757CA1C22"), TypeLibType((short) 0x1010), DefaultMember("Value")]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("BB12B084-73D8-4ADF-8EFA-CB2757CA1C22"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), DefaultMember("Value")]
     public interface _DProgressBar
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]
         void AboutBox();
     }
 
-    [ComImport, Guid("41837751-7F27-46D2-91A1-0442FD6DA0DD"), TypeLibType((short) 0x1010), InterfaceType((short) 2), DefaultMember("Value")]
+    [ComImport, Guid("41837751-7F27-46D2-91A1-0442FD6DA0DD"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), DefaultMember("Value")]
     public interface _DPushButton
     {
         [DispId(-552)]
@@ -103,7 +103,7 @@ namespace XtremeSuiteControls
         void AboutBox();
     }
 
-    [ComImport, Guid("FF87BE9B-8784-4B18-976D-F889C1F8B1E9"), TypeLibType((short) 0x1000), InterfaceType((short) 2)]
+    [ComImport, Guid("FF87BE9B-8784-4B18-976D-F889C1F8B1E9"), TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DPushButtonEvents
     {
         /// <summary>
@@ -194,7 +194,7 @@ namespace XtremeSuiteControls
     /// This GUID differs from the one for _DPushButton only in its first digit; check the whole
     /// GUID when the two are edited, since a mix-up would bind to the wrong interface.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1010), InterfaceType((short) 2), Guid("51837751-7F27-46D2-91A1-0442FD6DA0DD"), DefaultMember("Value")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("51837751-7F27-46D2-91A1-0442FD6DA0DD"), DefaultMember("Value")]
     public interface _DRadioButton
     {
         [DispId(-552)]
@@ -205,7 +205,7 @@ namespace XtremeSuiteControls
     /// <summary>
     /// Likewise this GUID differs from that of _DPushButtonEvents only in its first digit.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1000), Guid("5F87BE9B-8784-4B18-976D-F889C1F8B1E9"), InterfaceType((short) 2)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("5F87BE9B-8784-4B18-976D-F889C1F8B1E9"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DRadioButtonEvents
     {
         [DispId(-600)]
@@ -262,7 +262,7 @@ namespace XtremeSuiteControls
     [ComVisible(false)]
     public delegate void _DRadioButtonEvents_OLEDragOverEventHandler([MarshalAs(UnmanagedType.Interface)] DataObject Data, ref int Effect, short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y, short state);
 
-    [ComImport, TypeLibType((short) 0x1010), InterfaceType((short) 2), Guid("DBEB0398-39C1-424F-9D94-FCA6112260B9")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("DBEB0398-39C1-424F-9D94-FCA6112260B9")]
     public interface _DResizer
     {
         /// <summary>
@@ -276,7 +276,7 @@ namespace XtremeSuiteControls
         void AboutBox();
     }
 
-    [ComImport, TypeLibType((short) 0x1000), InterfaceType((short) 2), Guid("5CCF5EAE-9731-436F-8D92-C949D200ADA1")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("5CCF5EAE-9731-436F-8D92-C949D200ADA1")]
     public interface _DResizerEvents
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-605)]
@@ -327,14 +327,14 @@ namespace XtremeSuiteControls
     /// The default member here is "_Value" with a leading underscore, unlike "Value" on the other
     /// controls; late-bound default access depends on this exact name.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1010), Guid("1712672C-EC4A-4D21-90B9-E63C79E049EB"), DefaultMember("_Value"), InterfaceType((short) 2)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), Guid("1712672C-EC4A-4D21-90B9-E63C79E049EB"), DefaultMember("_Value"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DScrollBar
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]
         void AboutBox();
     }
 
-    [Guid("00E032CB-FBBC-40DB-846D-05B2CE330888"), TypeLibType((short) 0x1000), ComImport, InterfaceType((short) 2)]
+    [Guid("00E032CB-FBBC-40DB-846D-05B2CE330888"), TypeLibType(TypeLibTypeFlags.FDispatchable), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DScrollBarEvents
     {
         /// <summary>
@@ -354,7 +354,7 @@ namespace XtremeSuiteControls
     [ComVisible(false)]
     public delegate void _DScrollBarEvents_ScrollEventHandler();
 
-    [ComImport, InterfaceType((short) 2), Guid("C6B66937-CF42-4D20-AA31-4A441110286D"), TypeLibType((short) 0x1010), DefaultMember("Value")]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("C6B66937-CF42-4D20-AA31-4A441110286D"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), DefaultMember("Value")]
     public interface _DSlider
     {
         [DispId(-552)]

@@ -7,12 +7,12 @@ namespace XtremeSuiteControls
     using System.Security;
 
     /// <summary>
-    /// Dispatch-only event sink (InterfaceType 2 is InterfaceIsIDispatch), so the control raises
+    /// Dispatch-only event sink (InterfaceIsIDispatch), so the control raises
     /// each event by DispId through IDispatch.Invoke; method order and names here do not matter,
     /// but each DispId must match the control's type library exactly or the handler is never
     /// reached.
     /// </summary>
-    [ComImport, Guid("27D0DF68-077E-414F-BDB7-C07CC582AAA4"), TypeLibType((short)0x1000), InterfaceType((short)2)]
+    [ComImport, Guid("27D0DF68-077E-414F-BDB7-C07CC582AAA4"), TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DTrayIconEvents
     {
         [DispId(1), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
@@ -67,11 +67,11 @@ namespace XtremeSuiteControls
     public delegate void _DTrayIconEvents_MouseUpEventHandler(short Button, short Shift, [ComAliasName("stdole.OLE_XPOS_PIXELS")] int x, [ComAliasName("stdole.OLE_YPOS_PIXELS")] int y);
 
     /// <summary>
-    /// TypeLibType 0x1010 adds the dispatchable and hidden flags to the control's default
+    /// TypeLibType adds the dispatchable and hidden flags to the control's default
     /// interface; only the methods listed here can be called through this declaration, and each
     /// call goes through IDispatch by DispId.
     /// </summary>
-    [ComImport, InterfaceType((short)2), TypeLibType((short)0x1010), Guid("EE7BD35C-459D-4285-9E64-36C01E3659A4")]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), Guid("EE7BD35C-459D-4285-9E64-36C01E3659A4")]
     public interface _DTreeView
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(20)]
@@ -99,7 +99,7 @@ namespace XtremeSuiteControls
         void AboutBox();
     }
 
-    [ComImport, InterfaceType((short)2), Guid("A0379F6F-AB5E-4C8E-97A7-E02F99ACDA71"), TypeLibType((short)0x1000)]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("A0379F6F-AB5E-4C8E-97A7-E02F99ACDA71"), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface _DTreeViewEvents
     {
         /// <summary>
@@ -213,14 +213,14 @@ namespace XtremeSuiteControls
     /// DefaultMember("Value") makes Value the default member, so late-bound callers that omit the
     /// member name reach Value even though it is not declared in this interface.
     /// </summary>
-    [ComImport, InterfaceType((short)2), TypeLibType((short)0x1010), Guid("5CB2F496-5E7D-43C1-B9B7-8B082F07A2B1"), DefaultMember("Value")]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), Guid("5CB2F496-5E7D-43C1-B9B7-8B082F07A2B1"), DefaultMember("Value")]
     public interface _DUpDown
     {
         [DispId(-552), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         void AboutBox();
     }
 
-    [ComImport, TypeLibType((short)0x1000), Guid("7CF55A07-2981-4FB2-A62C-AC1422205590"), InterfaceType((short)2)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("7CF55A07-2981-4FB2-A62C-AC1422205590"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DUpDownEvents
     {
         [DispId(1), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
@@ -240,7 +240,7 @@ namespace XtremeSuiteControls
     [ComVisible(false)]
     public delegate void _DUpDownEvents_UpClickEventHandler();
 
-    [ComImport, TypeLibType((short)0x1010), InterfaceType((short)2), Guid("F0AE5A41-0B8A-4298-8396-81F0F31326CB")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("F0AE5A41-0B8A-4298-8396-81F0F31326CB")]
     public interface _DWebBrowser
     {
         /// <summary>

@@ -1814,7 +1814,7 @@ namespace XtremeSuiteControls {
     /// <clsid>{5313E8B2-2CB1-45D8-8D33-FE9BBCF1D361}</clsid>
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("XtremeSuiteControls._DCheckBoxEvents\0\0")]
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(38)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FLicensed | System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
     [System.Reflection.DefaultMember("Value")]
     [System.Runtime.InteropServices.Guid("5313E8B2-2CB1-45D8-8D33-FE9BBCF1D361")]
     [System.Runtime.InteropServices.ComImport()]
