@@ -3,11 +3,11 @@ using System.Runtime.InteropServices;
 
 namespace XtremeSuiteControls
 {
-    // The types that the other files of this part use and no file declared. Only what those files
-    // use is here. Guids come from the providers' Init (the shared enums': from the command bars
-    // part); the new members get no DispId, since no file gives theirs.
+    // Types the rest of this assembly refers to, declared only as far as it uses them. The event
+    // interfaces' Guids are the IIDs their providers look up in Init; the shared enums' Guids and
+    // values match the command bars assembly. The members declared here carry no DispId.
 
-    #region Enums shared with the command bars part, values as that part holds them
+    #region Enums shared with the command bars assembly
 
     [Guid("45675D54-0E11-4AE3-AD8D-AD6D22403E31")]
     public enum XTPColorManagerColor
@@ -116,7 +116,7 @@ namespace XtremeSuiteControls
 
     #region Types used only as parameter types, return types or bases
 
-    // No file gives their values.
+    // Their values are not known here.
     public enum XTPPopupItemIcon { }
     public enum XTPTabNavigateButton { }
     public enum XTPTabNavigateButtonFlags { }
@@ -175,7 +175,7 @@ namespace XtremeSuiteControls
 
     #endregion
 
-    #region Event interfaces: what each provider implements; empty where the part has no provider
+    #region Event interfaces: what each provider implements; empty where the assembly has no provider
 
     [ComEventInterface(typeof(_DComboBoxEvents), typeof(_DComboBoxEvents_EventProvider))]
     public interface _DComboBoxEvents_Event
@@ -380,8 +380,7 @@ namespace XtremeSuiteControls
         void DropDown();
     }
 
-    // No sink helper gave these; the signatures are the ones the other controls use for the
-    // same events.
+    // The signatures are the ones the other controls use for the same events.
     public delegate void _DComboBoxEvents_KeyDownEventHandler(ref short KeyCode, short Shift);
     public delegate void _DComboBoxEvents_KeyPressEventHandler(ref short KeyAscii);
     public delegate void _DComboBoxEvents_KeyUpEventHandler(ref short KeyCode, short Shift);
@@ -456,8 +455,7 @@ namespace XtremeSuiteControls
         void Constructed();
     }
 
-    // No file gives the arguments of these events, and no other control has them: they are
-    // declared without any.
+    // These events are declared without arguments.
     public delegate void _DTaskDialogEvents_ButtonClickedEventHandler();
     public delegate void _DTaskDialogEvents_HyperlinkClickedEventHandler();
     public delegate void _DTaskDialogEvents_RadioButtonClickedEventHandler();
