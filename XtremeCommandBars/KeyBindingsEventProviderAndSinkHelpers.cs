@@ -407,7 +407,7 @@ namespace XtremeCommandBars {
 			// Asks the source object for the connection point of the key-bindings event interface.
 			// The Guid bytes are that interface's identifier.
 			this.m_ConnectionPointContainer.FindConnectionPoint(ref tmp_guid, out pCP);
-			this.m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)pCP;
+			this.m_ConnectionPoint = pCP;
 			// Starts a new list, which replaces the null left behind after the last handler was
 			// removed.
 			this.m_aEventSinkHelpers = new System.Collections.ArrayList();

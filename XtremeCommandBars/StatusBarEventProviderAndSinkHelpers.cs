@@ -85,7 +85,7 @@ namespace XtremeCommandBars
             IConnectionPoint tmpConnectionPoint = null;
             Guid g = new Guid(new byte[]{0x16,0x7b,0x0a,0x28,0xe8,0x7b,0xec,0x42,0x87,0x0c,0x88,0x49,0xf5,0x54,0x0f,0x14});
             m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmpConnectionPoint);
-            m_ConnectionPoint = (IConnectionPoint) tmpConnectionPoint;
+            m_ConnectionPoint = tmpConnectionPoint;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 

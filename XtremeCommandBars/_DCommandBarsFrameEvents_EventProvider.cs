@@ -38,7 +38,7 @@ namespace XtremeCommandBars
 			m_ConnectionPointContainer.FindConnectionPoint(ref temp_Guid, out temp_connectionPoint);
 			// The sink list is created only after the lookup, so a failed lookup leaves both
 			// fields null and the next add tries again.
-			m_ConnectionPoint = (IConnectionPoint)temp_connectionPoint;
+			m_ConnectionPoint = temp_connectionPoint;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
