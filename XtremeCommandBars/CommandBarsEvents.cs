@@ -57,7 +57,7 @@ namespace XtremeCommandBars
     [ComVisible(false)] public delegate void _DCommandBarsEvents_OLEStartDragEventHandler(ref DataObject DataObject, ref int AllowedEffects);
     [ComVisible(false)] public delegate void _DCommandBarsEvents_OLECompleteDragEventHandler(ref int Effect);
 
-    [ComImport, Guid("BEBCFF31-D2EF-4119-BBBB-8314B5794E11"), TypeLibType((short) 0x1000), InterfaceType((short) 2)]
+    [ComImport, Guid("BEBCFF31-D2EF-4119-BBBB-8314B5794E11"), TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DCommandBarsFrameEvents
     {
         void Execute(CommandBarControl Control);
@@ -160,7 +160,7 @@ namespace XtremeCommandBars
         void remove_OLECompleteDrag(_DCommandBarsFrameEvents_OLECompleteDragEventHandler handler);
     }
 
-    [ComImport, Guid("280A7B16-7BE8-42EC-870C-8849F5540F14"), TypeLibType((short) 0x1000), InterfaceType((short) 2)]
+    [ComImport, Guid("280A7B16-7BE8-42EC-870C-8849F5540F14"), TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IStatusBarEvents
     {
         void MouseDown(short Button, short Shift, int X, int Y);

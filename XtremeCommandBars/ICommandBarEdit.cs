@@ -6,10 +6,10 @@ namespace XtremeCommandBars
 
 #pragma warning disable CS1591
     /// <summary>
-    /// Dispatch-only interface (InterfaceType 2), so every call is late-bound by DispId; the
+    /// Dispatch-only interface (InterfaceIsIDispatch), so every call is late-bound by DispId; the
     /// DispIds must match the component's type library, and member order here does not matter.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1000), Guid("03C5E982-7A03-46D9-B095-9FB1F825530D"), InterfaceType((short) 2)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("03C5E982-7A03-46D9-B095-9FB1F825530D"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ICommandBarEdit
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(0x10)]

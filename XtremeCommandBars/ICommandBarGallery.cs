@@ -9,7 +9,7 @@ namespace XtremeCommandBars
     /// Dispatch-only; the shared control members keep the same DispIds as the other control
     /// interfaces, so they must not be renumbered.
     /// </summary>
-    [ComImport, Guid("ADA28A35-789A-40D9-B564-7577DA549319"), TypeLibType((short) 0x1000), InterfaceType((short) 2)]
+    [ComImport, Guid("ADA28A35-789A-40D9-B564-7577DA549319"), TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ICommandBarGallery
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(0x10)]

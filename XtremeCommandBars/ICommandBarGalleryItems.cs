@@ -9,7 +9,7 @@ namespace XtremeCommandBars
     /// <summary>
     /// Enumerable through DispId -4 (DISPID_NEWENUM); foreach relies on that id.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1000), Guid("ADC28A35-789A-40D9-B564-7577DA549319"), InterfaceType((short) 2)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("ADC28A35-789A-40D9-B564-7577DA549319"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ICommandBarGalleryItems : IEnumerable
     {
         [return: MarshalAs(UnmanagedType.Interface)]
@@ -23,7 +23,7 @@ namespace XtremeCommandBars
         /// hides IEnumerable.GetEnumerator so foreach binds here.
         /// </summary>
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [TypeLibFunc((short) 1), DispId(-4), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted), DispId(-4), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         new IEnumerator GetEnumerator();
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(5)]
         void DeleteAll();

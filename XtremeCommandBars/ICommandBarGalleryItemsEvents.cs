@@ -9,7 +9,7 @@ namespace XtremeCommandBars
     /// Event source interface; the component calls DrawItem on the sink for each gallery item it
     /// paints.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1000), Guid("ADAA7B16-7BE8-42EC-870C-8849F5540F14"), InterfaceType((short) 2)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("ADAA7B16-7BE8-42EC-870C-8849F5540F14"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ICommandBarGalleryItemsEvents
     {
         [DispId(1), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]

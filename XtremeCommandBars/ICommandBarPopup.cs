@@ -8,7 +8,7 @@ namespace XtremeCommandBars
     /// <summary>
     /// Dispatch-only popup control; shares the DispIds used by the edit and gallery controls.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1000), Guid("09028A35-789A-40D9-B564-7577DA549319"), InterfaceType((short) 2)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("09028A35-789A-40D9-B564-7577DA549319"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ICommandBarPopup
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(0x10)]

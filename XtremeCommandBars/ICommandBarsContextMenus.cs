@@ -9,14 +9,14 @@ namespace XtremeCommandBars
     /// <summary>
     /// Collection of context-menu bars; foreach goes through DispId -4.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1000), Guid("777CBB00-0690-4528-8656-E33E61F39377"), InterfaceType((short) 2)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("777CBB00-0690-4528-8656-E33E61F39377"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ICommandBarsContextMenus : IEnumerable
     {
         /// <summary>
         /// The custom marshaler adapts IEnumVARIANT to IEnumerator.
         /// </summary>
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), TypeLibFunc((short) 1), DispId(-4)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), TypeLibFunc(TypeLibFuncFlags.FRestricted), DispId(-4)]
         new IEnumerator GetEnumerator();
         [return: MarshalAs(UnmanagedType.Interface)]
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(2)]

@@ -9,7 +9,7 @@ namespace XtremeCommandBars
     /// <summary>
     /// Dispatch-only; option calls are late-bound by DispId.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1000), Guid("4B826F9B-C83A-4EB1-A94F-B01DCB3CA663"), InterfaceType((short) 2)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("4B826F9B-C83A-4EB1-A94F-B01DCB3CA663"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ICommandBarsOptions
     {
         [DispId(9), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]

@@ -5,7 +5,7 @@ namespace XtremeCommandBars
     using System.Runtime.InteropServices;
 
 #pragma warning disable CS1591
-    [ComImport, Guid("235113E7-46A4-4F99-83D8-C6D3C2B390FC"), InterfaceType((short) 2), TypeLibType((short) 0x1000)]
+    [ComImport, Guid("235113E7-46A4-4F99-83D8-C6D3C2B390FC"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface IDialogBar
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(8)]

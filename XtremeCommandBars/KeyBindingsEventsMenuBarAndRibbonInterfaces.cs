@@ -7,11 +7,11 @@ namespace XtremeCommandBars
 
     
     /// <summary>
-    /// Event sink for key-binding changes. InterfaceType 2 makes it dispatch-only, so the native
+    /// Event sink for key-binding changes. InterfaceIsIDispatch makes it dispatch-only, so the native
     /// side calls these methods by DispId through IDispatch::Invoke, and the DispIds must match the
     /// type library.
     /// </summary>
-    [ComImport, Guid("380A7B16-7BE8-42EC-870C-8849F5540F14"), TypeLibType(((short)0x1000)), InterfaceType(((short)2))]
+    [ComImport, Guid("380A7B16-7BE8-42EC-870C-8849F5540F14"), TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IKeyBindingsEvents
     {
         /// <summary>
@@ -58,7 +58,7 @@ namespace XtremeCommandBars
     /// Dispatch-only view of a menu bar. Calls bind by DispId, not by vtable order, so declarations
     /// can be reordered but DispIds must not change.
     /// </summary>
-    [ComImport, TypeLibType(((short)0x1000)), InterfaceType(((short)2)), Guid("888CBB00-0690-4528-8656-E33E61F39377")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("888CBB00-0690-4528-8656-E33E61F39377")]
     public interface IMenuBar
     {
         [DispId(8), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -108,14 +108,14 @@ namespace XtremeCommandBars
     /// Collection of per-document menus, each keyed by the Id later passed to
     /// IMenuBar.SwitchMDIMenu.
     /// </summary>
-    [ComImport, Guid("444CBB00-0690-4528-8656-E33E61F39377"), TypeLibType(((short)0x1000)), InterfaceType(((short)2))]
+    [ComImport, Guid("444CBB00-0690-4528-8656-E33E61F39377"), TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IMenuBarMDIMenus : IEnumerable
     {
         /// <summary>
         /// DispId -4 is the standard DISPID_NEWENUM. The custom marshaler wraps the returned
         /// IEnumVARIANT so foreach works over the collection.
         /// </summary>
-        [DispId(-4), TypeLibFunc(((short)1)), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(-4), TypeLibFunc(TypeLibFuncFlags.FRestricted), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         new IEnumerator GetEnumerator();
         [DispId(2), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -128,7 +128,7 @@ namespace XtremeCommandBars
     /// <summary>
     /// Painting hooks that draw bar parts into a caller-supplied device context.
     /// </summary>
-    [ComImport, TypeLibType(((short)0x1000)), InterfaceType(((short)2)), Guid("555113E7-46A4-4F99-83D8-C6D3C2B390FC")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("555113E7-46A4-4F99-83D8-C6D3C2B390FC")]
     public interface IPaintManager
     {
         [DispId(6), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -158,7 +158,7 @@ namespace XtremeCommandBars
     /// (0x11 is 17), so the two declarations agree. The interfaces are still separate and not
     /// interchangeable.
     /// </summary>
-    [ComImport, Guid("ADD113E7-46A4-4F99-83D8-C6D3C2B390FC"), InterfaceType(((short)2)), TypeLibType(((short)0x1000))]
+    [ComImport, Guid("ADD113E7-46A4-4F99-83D8-C6D3C2B390FC"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface IRibbonBar : IEnumerable
     {
         [DispId(8), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -189,7 +189,7 @@ namespace XtremeCommandBars
         /// <summary>
         /// DISPID_NEWENUM lets the ribbon bar be enumerated with foreach.
         /// </summary>
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4), TypeLibFunc(((short)1))]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         new IEnumerator GetEnumerator();
         [DispId(0x6b), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -216,13 +216,13 @@ namespace XtremeCommandBars
         void RemoveTab(int Index);
     }
 
-    [ComImport, InterfaceType(((short)2)), Guid("A77113E7-46A4-4F99-83D8-C6D3C2B390FC"), TypeLibType(((short)0x1000))]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("A77113E7-46A4-4F99-83D8-C6D3C2B390FC"), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface IRibbonGroup : IEnumerable
     {
         /// <summary>
         /// Enumerates the controls in the group through DISPID_NEWENUM.
         /// </summary>
-        [DispId(-4), TypeLibFunc(((short)1)), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(-4), TypeLibFunc(TypeLibFuncFlags.FRestricted), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         new IEnumerator GetEnumerator();
         /// <summary>
@@ -247,7 +247,7 @@ namespace XtremeCommandBars
         void GetRect(out int Left, out int Top, out int Right, out int Bottom);
     }
 
-    [ComImport, TypeLibType(((short)0x1000)), InterfaceType(((short)2)), Guid("A11113E7-46A4-4F99-83D8-C6D3C2B390FC")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("A11113E7-46A4-4F99-83D8-C6D3C2B390FC")]
     public interface IRibbonGroups : IEnumerable
     {
         /// <summary>
@@ -257,7 +257,7 @@ namespace XtremeCommandBars
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(100)]
         [return: MarshalAs(UnmanagedType.Interface)]
         RibbonGroup InsertGroup(int Index, [MarshalAs(UnmanagedType.BStr)] string Caption, int Id);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(((short)1)), DispId(-4)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FRestricted), DispId(-4)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         new IEnumerator GetEnumerator();
         [DispId(0x66), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -272,7 +272,7 @@ namespace XtremeCommandBars
         void RemoveAll();
     }
 
-    [ComImport, TypeLibType(((short)0x1000)), Guid("A33113E7-46A4-4F99-83D8-C6D3C2B390FC"), InterfaceType(((short)2))]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("A33113E7-46A4-4F99-83D8-C6D3C2B390FC"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IRibbonTab
     {
         /// <summary>
