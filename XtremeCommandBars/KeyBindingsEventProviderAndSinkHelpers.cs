@@ -430,15 +430,15 @@ namespace XtremeCommandBars {
 
 					// Each handler gets its own helper and its own connection. Adding the same
 					// delegate twice makes two connections, and each needs its own remove.
-					IKeyBindingsEvents_SinkHelper _SinkHelper = new IKeyBindingsEvents_SinkHelper();
+					IKeyBindingsEvents_SinkHelper sinkHelper = new IKeyBindingsEvents_SinkHelper();
 					int cookie = 0;
 					// Advise runs before the delegate is assigned. A notification arriving in that
 					// gap finds a null delegate and is ignored.
-					this.m_ConnectionPoint.Advise(_SinkHelper, out cookie);
+					this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
 					// The cookie is kept so that remove can Unadvise this exact connection.
-					_SinkHelper.m_dwCookie = cookie;
-					_SinkHelper.m_BeforeTranslateDelegate = value;
-					this.m_aEventSinkHelpers.Add(_SinkHelper);
+					sinkHelper.m_dwCookie = cookie;
+					sinkHelper.m_BeforeTranslateDelegate = value;
+					this.m_aEventSinkHelpers.Add(sinkHelper);
 				}
 			}
 			remove
@@ -455,17 +455,17 @@ namespace XtremeCommandBars {
 						int count = this.m_aEventSinkHelpers.Count;
 						for(int i = 0; i < count; ++i)
 						{
-							IKeyBindingsEvents_SinkHelper _SinkHelper = (IKeyBindingsEvents_SinkHelper)this.m_aEventSinkHelpers[i];
+							IKeyBindingsEvents_SinkHelper sinkHelper = (IKeyBindingsEvents_SinkHelper)this.m_aEventSinkHelpers[i];
 							// Helpers serving the other two events have a null delegate here and
 							// are skipped. Equals matches delegates by target and method, so an
 							// equal delegate created separately also matches.
-							if(_SinkHelper.m_BeforeTranslateDelegate != null && _SinkHelper.m_BeforeTranslateDelegate.Equals(value))
+							if(sinkHelper.m_BeforeTranslateDelegate != null && sinkHelper.m_BeforeTranslateDelegate.Equals(value))
 							{
 								// Only the first match is removed; the break stops the loop.
 								// Removing the entry before Unadvise keeps the list in step with
 								// the live connections.
 								this.m_aEventSinkHelpers.RemoveAt(i);
-								this.m_ConnectionPoint.Unadvise(_SinkHelper.m_dwCookie);
+								this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 								if(count == 1)
 								{
 									// With no subscribers left, the connection point's COM
@@ -493,12 +493,12 @@ namespace XtremeCommandBars {
 					if(this.m_ConnectionPoint == null)
 						this.Init();
 
-					IKeyBindingsEvents_SinkHelper _SinkHelper = new IKeyBindingsEvents_SinkHelper();
+					IKeyBindingsEvents_SinkHelper sinkHelper = new IKeyBindingsEvents_SinkHelper();
 					int cookie = 0;
-					this.m_ConnectionPoint.Advise(_SinkHelper, out cookie);
-					_SinkHelper.m_dwCookie = cookie;
-					_SinkHelper.m_BeforeAddDelegate = value;
-					this.m_aEventSinkHelpers.Add(_SinkHelper);
+					this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+					sinkHelper.m_dwCookie = cookie;
+					sinkHelper.m_BeforeAddDelegate = value;
+					this.m_aEventSinkHelpers.Add(sinkHelper);
 				}
 			}
 			remove
@@ -510,13 +510,13 @@ namespace XtremeCommandBars {
 						int count = this.m_aEventSinkHelpers.Count;
 						for(int i = 0; i < count; ++i)
 						{
-							IKeyBindingsEvents_SinkHelper _SinkHelper = (IKeyBindingsEvents_SinkHelper)this.m_aEventSinkHelpers[i];
+							IKeyBindingsEvents_SinkHelper sinkHelper = (IKeyBindingsEvents_SinkHelper)this.m_aEventSinkHelpers[i];
 							// Same matching rule as BeforeTranslate, applied to the BeforeAdd
 							// delegate.
-							if(_SinkHelper.m_BeforeAddDelegate != null && _SinkHelper.m_BeforeAddDelegate.Equals(value))
+							if(sinkHelper.m_BeforeAddDelegate != null && sinkHelper.m_BeforeAddDelegate.Equals(value))
 							{
 								this.m_aEventSinkHelpers.RemoveAt(i);
-								this.m_ConnectionPoint.Unadvise(_SinkHelper.m_dwCookie);
+								this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 								if(count == 1)
 								{
 									System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -540,12 +540,12 @@ namespace XtremeCommandBars {
 					if(this.m_ConnectionPoint == null)
 						this.Init();
 
-					IKeyBindingsEvents_SinkHelper _SinkHelper = new IKeyBindingsEvents_SinkHelper();
+					IKeyBindingsEvents_SinkHelper sinkHelper = new IKeyBindingsEvents_SinkHelper();
 					int cookie = 0;
-					this.m_ConnectionPoint.Advise(_SinkHelper, out cookie);
-					_SinkHelper.m_dwCookie = cookie;
-					_SinkHelper.m_BeforeRemoveDelegate = value;
-					this.m_aEventSinkHelpers.Add(_SinkHelper);
+					this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+					sinkHelper.m_dwCookie = cookie;
+					sinkHelper.m_BeforeRemoveDelegate = value;
+					this.m_aEventSinkHelpers.Add(sinkHelper);
 				}
 			}
 			remove
@@ -557,13 +557,13 @@ namespace XtremeCommandBars {
 						int count = this.m_aEventSinkHelpers.Count;
 						for(int i = 0; i < count; ++i)
 						{
-							IKeyBindingsEvents_SinkHelper _SinkHelper = (IKeyBindingsEvents_SinkHelper)this.m_aEventSinkHelpers[i];
+							IKeyBindingsEvents_SinkHelper sinkHelper = (IKeyBindingsEvents_SinkHelper)this.m_aEventSinkHelpers[i];
 							// Same matching rule as BeforeTranslate, applied to the BeforeRemove
 							// delegate.
-							if(_SinkHelper.m_BeforeRemoveDelegate != null && _SinkHelper.m_BeforeRemoveDelegate.Equals(value))
+							if(sinkHelper.m_BeforeRemoveDelegate != null && sinkHelper.m_BeforeRemoveDelegate.Equals(value))
 							{
 								this.m_aEventSinkHelpers.RemoveAt(i);
-								this.m_ConnectionPoint.Unadvise(_SinkHelper.m_dwCookie);
+								this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 								if(count == 1)
 								{
 									System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);

@@ -59,16 +59,16 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
 				// Advise runs before the helper is stored. If it throws, no delegate is set and
 				// nothing is added to the list.
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
 				// The cookie is the only handle Unadvise accepts, so it has to be kept with the
 				// helper that owns the delegate.
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_ExecuteDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_ExecuteDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -88,17 +88,17 @@ namespace XtremeCommandBars
 					// list.
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
 						// Only helpers whose Execute field is set can match, so helpers for other
 						// events are skipped. A null handler never matches because the field is
 						// checked for null first. Delegate Equals compares target and method, so
 						// an equal delegate created elsewhere also matches.
-						if ((temp_EventSinkHelper.m_ExecuteDelegate != null) && (temp_EventSinkHelper.m_ExecuteDelegate.Equals(handler)))
+						if ((sinkHelper.m_ExecuteDelegate != null) && (sinkHelper.m_ExecuteDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							// The cookie stored at Advise time identifies this sink to the
 							// connection point.
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							// count is the size before removal, so 1 means the list is now empty.
 							// With two handlers, removing one leaves count at 2 and the connection
 							// stays open.
@@ -134,12 +134,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_UpdateDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_UpdateDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -156,11 +156,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_UpdateDelegate != null) && (temp_EventSinkHelper.m_UpdateDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_UpdateDelegate != null) && (sinkHelper.m_UpdateDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -186,12 +186,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_ResizeDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_ResizeDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -208,11 +208,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_ResizeDelegate != null) && (temp_EventSinkHelper.m_ResizeDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_ResizeDelegate != null) && (sinkHelper.m_ResizeDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -238,12 +238,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_GetClientBordersWidthDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_GetClientBordersWidthDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -260,11 +260,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_GetClientBordersWidthDelegate != null) && (temp_EventSinkHelper.m_GetClientBordersWidthDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_GetClientBordersWidthDelegate != null) && (sinkHelper.m_GetClientBordersWidthDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -290,12 +290,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_ControlSelectedDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_ControlSelectedDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -312,11 +312,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_ControlSelectedDelegate != null) && (temp_EventSinkHelper.m_ControlSelectedDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_ControlSelectedDelegate != null) && (sinkHelper.m_ControlSelectedDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -342,12 +342,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_InitCommandsPopupDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_InitCommandsPopupDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -363,11 +363,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_InitCommandsPopupDelegate != null) && (temp_EventSinkHelper.m_InitCommandsPopupDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_InitCommandsPopupDelegate != null) && (sinkHelper.m_InitCommandsPopupDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -393,12 +393,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_ResizeClientDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_ResizeClientDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -414,11 +414,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_ResizeClientDelegate != null) && (temp_EventSinkHelper.m_ResizeClientDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_ResizeClientDelegate != null) && (sinkHelper.m_ResizeClientDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -444,12 +444,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_SpecialColorChangedDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_SpecialColorChangedDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -465,11 +465,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_SpecialColorChangedDelegate != null) && (temp_EventSinkHelper.m_SpecialColorChangedDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_SpecialColorChangedDelegate != null) && (sinkHelper.m_SpecialColorChangedDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -495,12 +495,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_RepositionAlignedControlsDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_RepositionAlignedControlsDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -517,11 +517,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_RepositionAlignedControlsDelegate != null) && (temp_EventSinkHelper.m_RepositionAlignedControlsDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_RepositionAlignedControlsDelegate != null) && (sinkHelper.m_RepositionAlignedControlsDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -547,12 +547,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_CustomizationDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_CustomizationDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -568,11 +568,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_CustomizationDelegate != null) && (temp_EventSinkHelper.m_CustomizationDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_CustomizationDelegate != null) && (sinkHelper.m_CustomizationDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -598,12 +598,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_ToolBarVisibleChangedDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_ToolBarVisibleChangedDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -620,11 +620,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_ToolBarVisibleChangedDelegate != null) && (temp_EventSinkHelper.m_ToolBarVisibleChangedDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_ToolBarVisibleChangedDelegate != null) && (sinkHelper.m_ToolBarVisibleChangedDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -650,12 +650,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_ControlRButtonUpDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_ControlRButtonUpDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -671,11 +671,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_ControlRButtonUpDelegate != null) && (temp_EventSinkHelper.m_ControlRButtonUpDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_ControlRButtonUpDelegate != null) && (sinkHelper.m_ControlRButtonUpDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -701,12 +701,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_CustomizationDoneDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_CustomizationDoneDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -722,11 +722,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_CustomizationDoneDelegate != null) && (temp_EventSinkHelper.m_CustomizationDoneDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_CustomizationDoneDelegate != null) && (sinkHelper.m_CustomizationDoneDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -752,12 +752,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_CommandBarKeyDownDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_CommandBarKeyDownDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -773,11 +773,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_CommandBarKeyDownDelegate != null) && (temp_EventSinkHelper.m_CommandBarKeyDownDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_CommandBarKeyDownDelegate != null) && (sinkHelper.m_CommandBarKeyDownDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -803,12 +803,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_ToolBarContextMenuDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_ToolBarContextMenuDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -824,11 +824,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_ToolBarContextMenuDelegate != null) && (temp_EventSinkHelper.m_ToolBarContextMenuDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_ToolBarContextMenuDelegate != null) && (sinkHelper.m_ToolBarContextMenuDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -854,12 +854,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_TrackingModeChangedDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_TrackingModeChangedDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -875,11 +875,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_TrackingModeChangedDelegate != null) && (temp_EventSinkHelper.m_TrackingModeChangedDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_TrackingModeChangedDelegate != null) && (sinkHelper.m_TrackingModeChangedDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -905,12 +905,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_CustomizationResetToolBarDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_CustomizationResetToolBarDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -927,11 +927,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_CustomizationResetToolBarDelegate != null) && (temp_EventSinkHelper.m_CustomizationResetToolBarDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_CustomizationResetToolBarDelegate != null) && (sinkHelper.m_CustomizationResetToolBarDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -957,12 +957,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_CustomizationAddToolBarDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_CustomizationAddToolBarDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -979,11 +979,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_CustomizationAddToolBarDelegate != null) && (temp_EventSinkHelper.m_CustomizationAddToolBarDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_CustomizationAddToolBarDelegate != null) && (sinkHelper.m_CustomizationAddToolBarDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -1009,12 +1009,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_CustomizationDeleteToolBarDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_CustomizationDeleteToolBarDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -1031,11 +1031,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_CustomizationDeleteToolBarDelegate != null) && (temp_EventSinkHelper.m_CustomizationDeleteToolBarDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_CustomizationDeleteToolBarDelegate != null) && (sinkHelper.m_CustomizationDeleteToolBarDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -1061,12 +1061,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_ControlNotifyDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_ControlNotifyDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -1082,11 +1082,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_ControlNotifyDelegate != null) && (temp_EventSinkHelper.m_ControlNotifyDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_ControlNotifyDelegate != null) && (sinkHelper.m_ControlNotifyDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -1112,12 +1112,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_GetActiveDocumentIDDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_GetActiveDocumentIDDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -1133,11 +1133,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_GetActiveDocumentIDDelegate != null) && (temp_EventSinkHelper.m_GetActiveDocumentIDDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_GetActiveDocumentIDDelegate != null) && (sinkHelper.m_GetActiveDocumentIDDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -1163,12 +1163,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_OLEStartDragDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_OLEStartDragDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -1184,11 +1184,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_OLEStartDragDelegate != null) && (temp_EventSinkHelper.m_OLEStartDragDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_OLEStartDragDelegate != null) && (sinkHelper.m_OLEStartDragDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
@@ -1214,12 +1214,12 @@ namespace XtremeCommandBars
 					Init();
 				}
 
-				_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
-				int temp_key = 0;
-				m_ConnectionPoint.Advise(temp_EventSinkHelper, out temp_key);
-				temp_EventSinkHelper.m_dwCookie = temp_key;
-				temp_EventSinkHelper.m_OLECompleteDragDelegate = handler;
-				m_aEventSinkHelpers.Add(temp_EventSinkHelper);
+				_DCommandBarsFrameEvents_SinkHelper sinkHelper = new _DCommandBarsFrameEvents_SinkHelper();
+				int cookie = 0;
+				m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				sinkHelper.m_OLECompleteDragDelegate = handler;
+				m_aEventSinkHelpers.Add(sinkHelper);
 			}
 		}
 
@@ -1235,11 +1235,11 @@ namespace XtremeCommandBars
 				{
 					for (int i = 0, count = m_aEventSinkHelpers.Count; i < count; i++)
 					{
-						_DCommandBarsFrameEvents_SinkHelper temp_EventSinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if ((temp_EventSinkHelper.m_OLECompleteDragDelegate != null) && (temp_EventSinkHelper.m_OLECompleteDragDelegate.Equals(handler)))
+						_DCommandBarsFrameEvents_SinkHelper sinkHelper = (_DCommandBarsFrameEvents_SinkHelper)m_aEventSinkHelpers[i];
+						if ((sinkHelper.m_OLECompleteDragDelegate != null) && (sinkHelper.m_OLECompleteDragDelegate.Equals(handler)))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
-							m_ConnectionPoint.Unadvise(temp_EventSinkHelper.m_dwCookie);
+							m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
 							if (count == 1)
 							{
 								Marshal.ReleaseComObject(m_ConnectionPoint);
