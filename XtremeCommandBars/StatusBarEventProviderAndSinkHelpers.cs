@@ -423,9 +423,9 @@ namespace XtremeCommandBars
         #endregion
 
 
-        public IStatusBarEvents_EventProvider(Object objectType)
+        public IStatusBarEvents_EventProvider(Object container)
         {
-            m_ConnectionPointContainer = (IConnectionPointContainer) objectType;
+            m_ConnectionPointContainer = (IConnectionPointContainer) container;
         }
 
         /// <summary>
