@@ -3,7 +3,7 @@ namespace XtremeCommandBars
     using System.Runtime.InteropServices;
 
     /// <summary>
-    /// What _DCommandBarsEvents_SinkHelper implements; the files give no IID for it, so it is not
+    /// What _DCommandBarsEvents_SinkHelper implements; no IID is declared for it, so it is not
     /// ComImport.
     /// </summary>
     public interface _DCommandBarsEvents

@@ -7,8 +7,8 @@ namespace XtremeCommandBars
     using System.Runtime.InteropServices;
 
     /// <summary>
-    /// Used only as parameter, return or base types here; the files give them no members and no
-    /// Guid, so they are not ComImport.
+    /// Used only as parameter, return or base types here; they declare no members and no Guid,
+    /// so they are not ComImport.
     /// </summary>
     public interface CommandBar
     {

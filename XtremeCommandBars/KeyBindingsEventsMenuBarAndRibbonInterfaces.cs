@@ -154,8 +154,7 @@ namespace XtremeCommandBars
     }
 
     /// <summary>
-    /// Shares many DispIds with IMenuBar, but GetWindowRect here is DispId 0x11 rather than 17
-    /// (0x11 is 17), so the two declarations agree. The interfaces are still separate and not
+    /// Shares many DispIds with IMenuBar, but the interfaces are separate and not
     /// interchangeable.
     /// </summary>
     [ComImport, Guid("ADD113E7-46A4-4F99-83D8-C6D3C2B390FC"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FDispatchable)]
