@@ -1,6 +1,5 @@
 namespace XtremeCalendarControl
 {
-    // CalendarThemeDayViewCell
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.Guid("573B8053-ACAA-4439-9089-2DDD51D6AF15")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
@@ -55,7 +54,6 @@ namespace XtremeCalendarControl
         }
     }
 
-    // CalendarThemeDayViewCellColors
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.Guid("DBEA5C68-2E46-4CF8-9E0B-7903327A5497")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
@@ -119,7 +117,6 @@ namespace XtremeCalendarControl
         }
     }
 
-    // CalendarThemeDayViewCellParams
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.Guid("329E0CE2-6FF6-4651-AC6B-4E8DEA910676")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
@@ -184,7 +181,6 @@ namespace XtremeCalendarControl
         }
     }
 
-    // CalendarThemeDayViewTimeScale
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.Guid("5341FBB3-98DD-4C92-826D-5E657784C4C2")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
@@ -309,7 +305,6 @@ namespace XtremeCalendarControl
         }
     }
 
-    // CalendarThemeDayViewTimeScaleCellParams
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.Guid("B7F15414-6A4D-4380-8A30-A5755F1AA4E5")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
@@ -356,7 +351,6 @@ namespace XtremeCalendarControl
         }
     }
 
-    // CalendarThemeEventIconsToDraw
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.Guid("DFCA4AD6-5111-45F4-9654-60FD545BB035")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
@@ -423,7 +417,6 @@ namespace XtremeCalendarControl
         }
     }
 
-    // CalendarThemeFontColor
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.Guid("3048B8F7-6324-46BF-A31A-01A8855AFCB6")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
@@ -462,7 +455,6 @@ namespace XtremeCalendarControl
         }
     }
 
-    // CalendarThemeFormulaMulDivC
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.Guid("AC5A223B-6E75-4E29-9A18-4B1F39809292")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
@@ -507,7 +499,6 @@ namespace XtremeCalendarControl
         }
     }
 
-    // CalendarThemeHeaderBackground
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.Guid("7A777526-348A-40D0-A80B-4F186A0342CF")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
@@ -545,7 +536,6 @@ namespace XtremeCalendarControl
         }
     }
 
-    // CalendarThemeHeaderText
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.Guid("815CA75A-5444-4AE8-B0E2-721A3F4FB272")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
@@ -593,7 +583,6 @@ namespace XtremeCalendarControl
         }
     }
 
-    // CalendarThemeImageListClass
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.Guid("DC4BBBAA-191E-41EE-871B-53F9B2E0DB30")]
@@ -633,7 +622,6 @@ namespace XtremeCalendarControl
         public virtual extern void RemoveAll();
     }
 
-    // CalendarThemeOffice2007Class
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.Guid("D55B94C0-227E-4903-8E47-41C144E7D103")]
@@ -665,7 +653,6 @@ namespace XtremeCalendarControl
         public virtual extern void DoPropExchange([System.Runtime.InteropServices.In, System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] PropExchange pPX);
     }
 
-    // CalendarThemeOffice2007DayView
     [System.Runtime.InteropServices.ComImport]
     [System.Runtime.InteropServices.Guid("D4CFE76F-D96D-4E59-876E-7423060B26FA")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]

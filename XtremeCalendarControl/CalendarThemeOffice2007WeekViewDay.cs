@@ -39,9 +39,6 @@ namespace XtremeCalendarControl
             set;
         }
 
-        /// <summary>
-        /// Having DispId and MethodImpl in either order on an accessor makes no difference.
-        /// </summary>
         [ComAliasName("stdole.OLE_COLOR")]
         [DispId(3)]
         uint BackgroundLightColor
