@@ -10,8 +10,8 @@ namespace XtremeCalendarControl;
 /// </summary>
 [ComImport]
 [Guid("71C62455-E8F3-4ED6-995A-750D7C4C1FDE")]
-[TypeLibType(4096)]
-[InterfaceType(2)]
+[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 public interface CalendarEventCategoryIDs : IEnumerable
 {
 	[DispId(1)]
@@ -42,7 +42,7 @@ public interface CalendarEventCategoryIDs : IEnumerable
 	/// managed IEnumerator so foreach works.
 	/// </summary>
 	[MethodImpl(MethodImplOptions.InternalCall | MethodImplOptions.PreserveSig)]
-	[TypeLibFunc(64)]
+	[TypeLibFunc(TypeLibFuncFlags.FHidden)]
 	[DispId(-4)]
 	[return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
 	new IEnumerator GetEnumerator();

@@ -10,8 +10,8 @@ namespace XtremeCalendarControl;
 [DefaultMember("LabelID")]
 [ComImport]
 [Guid("1B1C53B4-2327-49F0-947A-2B36FAEC730A")]
-[TypeLibType(4096)]
-[InterfaceType(2)]
+[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 public interface CalendarEventLabel
 {
 	[DispId(0)]

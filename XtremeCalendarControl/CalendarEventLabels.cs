@@ -9,8 +9,8 @@ namespace XtremeCalendarControl;
 /// </summary>
 [ComImport]
 [Guid("FDA57B78-5C8D-47EE-BE61-FC09C56CDD3A")]
-[TypeLibType(4096)]
-[InterfaceType(2)]
+[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 public interface CalendarEventLabels : IEnumerable
 {
 	[DispId(1)]

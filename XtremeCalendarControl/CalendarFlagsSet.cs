@@ -10,8 +10,8 @@ namespace XtremeCalendarControl;
 [DefaultMember("Flags")]
 [ComImport]
 [Guid("20DC2896-972D-41C0-93DB-0ECFEB85D536")]
-[TypeLibType(4096)]
-[InterfaceType(2)]
+[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 public interface CalendarFlagsSet
 {
 	[DispId(0)]

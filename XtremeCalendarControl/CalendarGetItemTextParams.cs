@@ -9,8 +9,8 @@ namespace XtremeCalendarControl;
 /// </summary>
 [ComImport]
 [Guid("77AABA8B-25A6-4A39-9895-5DA53358EDAB")]
-[TypeLibType(4096)]
-[InterfaceType(2)]
+[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 public interface CalendarGetItemTextParams
 {
 	/// <summary>

@@ -9,8 +9,8 @@ namespace XtremeCalendarControl;
 /// </summary>
 [ComImport]
 [Guid("AFED5027-B4A5-492F-ADA0-56E1B0772A53")]
-[TypeLibType(4096)]
-[InterfaceType(2)]
+[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 public interface CalendarHitTestInfo
 {
 	[DispId(1)]

@@ -10,8 +10,8 @@ namespace XtremeCalendarControl;
 /// </summary>
 [ComImport]
 [Guid("108F2771-6DD5-4F39-A03B-FD05ED5AE441")]
-[TypeLibType(4096)]
-[InterfaceType(2)]
+[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 public interface CalendarIconIDs : IEnumerable
 {
 	[DispId(1)]
@@ -37,7 +37,7 @@ public interface CalendarIconIDs : IEnumerable
 	}
 
 	[MethodImpl(MethodImplOptions.InternalCall | MethodImplOptions.PreserveSig)]
-	[TypeLibFunc(64)]
+	[TypeLibFunc(TypeLibFuncFlags.FHidden)]
 	[DispId(-4)]
 	[return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
 	new IEnumerator GetEnumerator();

@@ -10,7 +10,7 @@ namespace XtremeCalendarControl
     /// through COM using the Guid. The Guid must stay identical to the registered class or creation
     /// fails.
     /// </summary>
-    [TypeLibType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [Guid("900B0987-5244-4FC7-B987-DD29D2632455")]
     [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
@@ -61,9 +61,9 @@ namespace XtremeCalendarControl
     /// TypeLibType 4096 is the dispatchable type flag from the type library. This interface is
     /// never created directly; instances come from the component.
     /// </summary>
-    [TypeLibType(((short)4096))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("5DD53C77-0E47-4E84-8C33-FE964EA1586E")]
-    [InterfaceType(((short)2))]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [ComImport()]
     public interface CalendarResourceDescription
     {
@@ -110,7 +110,7 @@ namespace XtremeCalendarControl
         }
     }
     
-    [TypeLibType(((short)2))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [Guid("5857182A-F320-4BAB-83CC-B96261761D60")]
     [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
@@ -144,7 +144,7 @@ namespace XtremeCalendarControl
         public virtual extern void RemoveAll();
     }
     
-    [TypeLibType(((short)2))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [Guid("6B6A4D18-ECCA-4D1E-B4D9-7FBFC875F118")]
     [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
@@ -262,9 +262,9 @@ namespace XtremeCalendarControl
         xtpCalendarDPF_CloseOnDestroy = 32,
     }
     
-    [TypeLibType(((short)4096))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("7466056D-A609-48C5-BF08-C4FCE7F42DD2")]
-    [InterfaceType(((short)2))]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [ComImport()]
     public interface CalendarSchedule
     {
@@ -304,9 +304,9 @@ namespace XtremeCalendarControl
         }
     }
     
-    [TypeLibType(((short)4096))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("94D18C9C-1151-42EF-87EF-BF37E2A19483")]
-    [InterfaceType(((short)2))]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [ComImport()]
     public interface CalendarScheduleIDs : System.Collections.IEnumerable
     {
@@ -358,9 +358,9 @@ namespace XtremeCalendarControl
         void RemoveAll();
     }
     
-    [TypeLibType(((short)4096))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("BE419201-6EDB-4518-A246-48AC5E69FB7E")]
-    [InterfaceType(((short)2))]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [ComImport()]
     public interface CalendarSchedules : System.Collections.IEnumerable
     {
@@ -432,9 +432,9 @@ namespace XtremeCalendarControl
     /// The fields follow the Win32 SYSTEMTIME layout, each held as a 16-bit short. Valid date and
     /// time ranges fit well inside a short's positive range.
     /// </summary>
-    [TypeLibType(((short)4096))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("CAB5ADA8-591D-4490-9AA3-BB3EDC274E29")]
-    [InterfaceType(((short)2))]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [ComImport()]
     public interface CalendarSystemTime
     {
@@ -554,9 +554,9 @@ namespace XtremeCalendarControl
         xtpCalendarThemeOffice2007 = 3,
     }
     
-    [TypeLibType(((short)4096))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("879012E5-509C-4C70-A120-73AA63A03FFA")]
-    [InterfaceType(((short)2))]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [ComImport()]
     public interface CalendarThemeColorGradient
     {
@@ -612,9 +612,9 @@ namespace XtremeCalendarControl
         void SetSolidColor([In()] [ComAliasName("stdole.OLE_COLOR")] uint clrColor);
     }
     
-    [TypeLibType(((short)4096))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("BA3A3E50-F11B-46A6-9AB4-03DBA4BFE0B9")]
-    [InterfaceType(((short)2))]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [ComImport()]
     public interface CalendarThemeDayViewAllDayEvents
     {

@@ -9,8 +9,8 @@ namespace XtremeCalendarControl
     /// </summary>
     [ComImport()]
     [Guid("54D9E2F6-132A-4B5D-A035-2B75599E39A3")]
-    [TypeLibType((short)4096)]
-    [InterfaceType((short)2)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface CalendarThemeOffice2007MonthView
     {
         [DispId(10)]

@@ -9,8 +9,8 @@ namespace XtremeCalendarControl
     /// </summary>
     [ComImport()]
     [Guid("50126B8A-6975-4731-8007-29342A3343E2")]
-    [InterfaceType((short)2)]
-    [TypeLibType((short)4096)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface CalendarThemeOffice2007MonthViewDay
     {
         /// <summary>

@@ -8,9 +8,9 @@ namespace XtremeCalendarControl
     /// child objects at 110 to 113.
     /// </summary>
     [ComImport()]
-    [TypeLibType((short)4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("BEEF4A57-F9C6-4368-8EAD-B7B1051D64CA")]
-    [InterfaceType((short)2)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface CalendarThemeOffice2007MonthViewEvent
     {
         /// <summary>

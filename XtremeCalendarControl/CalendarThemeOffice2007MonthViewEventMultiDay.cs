@@ -9,8 +9,8 @@ namespace XtremeCalendarControl
     /// </summary>
     [ComImport()]
     [Guid("EF01A1A4-9E90-4CD5-AF5C-B2E50A464A05")]
-    [InterfaceType((short)2)]
-    [TypeLibType((short)4096)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface CalendarThemeOffice2007MonthViewEventMultiDay
     {
         /// <summary>

@@ -7,9 +7,9 @@ namespace XtremeCalendarControl
     /// Has no gripper colors (DispIds 100 to 101), only the child objects at 110 to 113.
     /// </summary>
     [ComImport()]
-    [InterfaceType((short)2)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [Guid("71E13475-1E7D-4FC4-B84E-71AC1716D84E")]
-    [TypeLibType((short)4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface CalendarThemeOffice2007MonthViewEventSingleDay
     {
         [DispId(110)]

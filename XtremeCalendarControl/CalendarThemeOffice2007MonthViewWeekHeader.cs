@@ -8,8 +8,8 @@ namespace XtremeCalendarControl
     /// </summary>
     [ComImport()]
     [Guid("A7C62F02-038A-4DDF-BCBF-890F98522F93")]
-    [InterfaceType((short)2)]
-    [TypeLibType((short)4096)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface CalendarThemeOffice2007MonthViewWeekHeader
     {
         /// <summary>

@@ -8,9 +8,9 @@ namespace XtremeCalendarControl
     /// to 14.
     /// </summary>
     [ComImport()]
-    [TypeLibType((short)4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("929F5498-B4BF-43C9-9D61-2194E5412D89")]
-    [InterfaceType((short)2)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface CalendarThemeOffice2007WeekView
     {
         [DispId(10)]

@@ -9,8 +9,8 @@ namespace XtremeCalendarControl
     /// </summary>
     [ComImport()]
     [Guid("049BDAC3-0A46-43A2-93E4-1FAF0AA51E67")]
-    [TypeLibType((short)4096)]
-    [InterfaceType((short)2)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface CalendarThemeOffice2007WeekViewDay
     {
         [DispId(1)]

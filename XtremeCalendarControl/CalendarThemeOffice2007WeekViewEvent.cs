@@ -7,9 +7,9 @@ namespace XtremeCalendarControl
     /// Mirrors the month-view Event DispIds (100 to 101, 110 to 113) under its own Guid.
     /// </summary>
     [ComImport()]
-    [InterfaceType((short)2)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [Guid("20266432-AE2A-4C06-AF6D-F260AA307456")]
-    [TypeLibType((short)4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface CalendarThemeOffice2007WeekViewEvent
     {
         /// <summary>

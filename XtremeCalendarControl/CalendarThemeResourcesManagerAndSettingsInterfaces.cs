@@ -9,7 +9,7 @@ namespace XtremeCalendarControl
     /// DispId. Reordering members breaks early-bound calls even when every DispId is kept.
     /// </summary>
     [ComImport, Guid("4B255059-5D67-4D85-80AA-B544F1F34305"), InterfaceType(ComInterfaceType.InterfaceIsDual)]
-    [TypeLibType((short)4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface ICalendarThemeOffice2007
     {
         [DispId(100)]
@@ -24,7 +24,7 @@ namespace XtremeCalendarControl
     /// Resource and data-provider setup that can be saved, loaded and pushed onto a calendar
     /// control. Indexes are positions in the manager's own lists.
     /// </summary>
-    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType((short)4112), Guid("3C9328BE-8B53-48D1-9C49-E08359C478DC")]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType(4112), Guid("3C9328BE-8B53-48D1-9C49-E08359C478DC")]
     public interface ICalendarResourcesManager
     {
         /// <summary>
@@ -77,7 +77,7 @@ namespace XtremeCalendarControl
         void RemoveAll();
     }
 
-    [ComImport, TypeLibType((short)4112), Guid("56E65756-62ED-4BAE-AC0B-99E0932AB022"), InterfaceType(ComInterfaceType.InterfaceIsDual)]
+    [ComImport, TypeLibType(4112), Guid("56E65756-62ED-4BAE-AC0B-99E0932AB022"), InterfaceType(ComInterfaceType.InterfaceIsDual)]
     public interface ICalendarGlobalSettings
     {
         /// <summary>

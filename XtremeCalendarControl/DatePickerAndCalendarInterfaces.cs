@@ -11,7 +11,7 @@ namespace XtremeCalendarControl
     /// The selection can be made of several blocks of consecutive days. BlocksCount gives the valid
     /// range for the indexer, 0 to BlocksCount - 1.
     /// </summary>
-    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType((short)0x1000), Guid("488D8E12-009E-46BE-B9CC-8713882F333A")]
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("488D8E12-009E-46BE-B9CC-8713882F333A")]
     public interface DatePickerSelection
     {
         [DispId(1)]
@@ -64,7 +64,7 @@ namespace XtremeCalendarControl
         /// Variant variant of GetMinReqRect for clients that can't pass ints by reference.
         /// TypeLibFunc 64 hides it from browsers.
         /// </summary>
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), TypeLibFunc((short)64), DispId(71)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FHidden), DispId(71)]
         public virtual extern void GetMinReqRectV([MarshalAs(UnmanagedType.Struct)] out object Width, [MarshalAs(UnmanagedType.Struct)] out object Height, int Row, int Column);
         /// <summary>
         /// Links the picker to a calendar control. DetachFromCalendar undoes this.
@@ -111,7 +111,7 @@ namespace XtremeCalendarControl
     [ComImport,
     Guid("933BE001-76DA-46DE-9EA7-D3F533DECDFE"),
     InterfaceType(ComInterfaceType.InterfaceIsDual),
-    TypeLibType((short)0x1000)]
+    TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface ICalendarDialogs
     {
         [DispId(10)]
@@ -145,7 +145,7 @@ namespace XtremeCalendarControl
     [ComImport,
     Guid("588D8E12-009E-46BE-B9CC-8713882F333A"),
     InterfaceType(ComInterfaceType.InterfaceIsDual),
-    TypeLibType((short)0x1000)]
+    TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface DatePickerSelectionBlock
     {
         /// <summary>
@@ -168,7 +168,7 @@ namespace XtremeCalendarControl
     [ComImport,
     Guid("1E6ED172-DDFB-4F5E-8FD8-A3A1C2C0D13D"),
     InterfaceType(ComInterfaceType.InterfaceIsDual),
-    TypeLibType((short)0x1000)]
+    TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface ICalendarEventCategories : IEnumerable
     {
         [DispId(2)]
@@ -195,7 +195,7 @@ namespace XtremeCalendarControl
         new IEnumerator GetEnumerator();
     }
 
-    [ComImport, Guid("FB788B9F-E371-4690-ACF6-538F88C33741"), TypeLibType((short)0x1000), InterfaceType(ComInterfaceType.InterfaceIsDual)]
+    [ComImport, Guid("FB788B9F-E371-4690-ACF6-538F88C33741"), TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsDual)]
     public interface ICalendarThemeImageList
     {
         /// <summary>
@@ -214,7 +214,7 @@ namespace XtremeCalendarControl
     /// <summary>
     /// TypeLibType 0x1010 marks this interface as hidden and dispatchable.
     /// </summary>
-    [ComImport, Guid("B9099044-4205-4F0A-B833-D49201DF2283"), InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType((short)0x1010)]
+    [ComImport, Guid("B9099044-4205-4F0A-B833-D49201DF2283"), InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType(0x1010)]
     public interface ICalendarResources : IEnumerable
     {
         [DispId(-4)]
@@ -228,7 +228,7 @@ namespace XtremeCalendarControl
         void RemoveAll();
     }
 
-    [ComImport, Guid("402D42B4-4E72-468C-96A8-C05F96ED713A"), InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType((short)0x1000)]
+    [ComImport, Guid("402D42B4-4E72-468C-96A8-C05F96ED713A"), InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface ICalendarResource
     {
         /// <summary>
