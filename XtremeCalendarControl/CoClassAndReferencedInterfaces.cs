@@ -39,7 +39,7 @@ namespace XtremeCalendarControl
     }
 
     /// <summary>
-    /// The files give no IID for _DDatePicker, and ComImport needs a Guid, so this one is not
+    /// _DDatePicker declares no IID, and ComImport needs a Guid, so this one is not
     /// ComImport and "new DatePicker()" is not available; create DatePickerClass instead.
     /// </summary>
     [CoClass(typeof(DatePickerClass))]
@@ -48,8 +48,8 @@ namespace XtremeCalendarControl
     }
 
     /// <summary>
-    /// The types below are only named as parameter, return or base types. Their members and
-    /// IIDs are not in these files, so they are declared empty and without a Guid.
+    /// The types below are only named as parameter, return or base types, so they are declared
+    /// empty and without a Guid.
     /// </summary>
     public interface _DDatePicker
     {
